@@ -1,6 +1,49 @@
-Public Class Configuration
-    Public MeltaVexMailConf As New MeltaVexMail.MailConfig
-End Class
+Namespace AppConfig
+
+    Public Class Configuration
+        Public MeltaVexMailConf As New MeltaVexMail.MailConfig
+        Public MeltaVexAppConfigData As New AppConfigData
+    End Class
+
+    Public Class AppConfigData
+        Public URLWebServLocateIP As String
+        Public TimeToCheckChange As Long
+        Public SendMailAlwaysOnStart As Boolean
+    End Class
+
+    ''' <summary>
+    ''' Loads and saves a Configuration as XML.
+    ''' </summary>
+    Public Class ConfMngmnt
+
+        ''' <summary>
+        ''' Where the file does not exist yet, a new Configuration is returned.
+        ''' </summary>
+        Public Shared Function Load(ByVal file As String) As Configuration
+            If Not IO.File.Exists(file) Then Return New Configuration
+            Using stream As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)
+                Return CType(New Xml.Serialization.XmlSerializer(GetType(Configuration)).Deserialize(stream), Configuration)
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' Returns False when the file can't be written.
+        ''' </summary>
+        Public Shared Function Save(ByVal file As String, ByVal conf As Configuration) As Boolean
+            Try
+                Using stream As New IO.FileStream(file, IO.FileMode.Create, IO.FileAccess.Write)
+                    Dim serializer As New Xml.Serialization.XmlSerializer(GetType(Configuration))
+                    serializer.Serialize(stream, conf)
+                End Using
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+    End Class
+
+End Namespace
 
 Namespace MeltaVexMail
 
