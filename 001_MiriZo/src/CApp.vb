@@ -16,13 +16,15 @@ Namespace AppConfig
     ''' </summary>
     Public Class ConfMngmnt
 
+        Private Shared ReadOnly Serializer As New Xml.Serialization.XmlSerializer(GetType(Configuration))
+
         ''' <summary>
         ''' Where the file does not exist yet, a new Configuration is returned.
         ''' </summary>
         Public Shared Function Load(ByVal file As String) As Configuration
             If Not IO.File.Exists(file) Then Return New Configuration
             Using stream As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)
-                Return CType(New Xml.Serialization.XmlSerializer(GetType(Configuration)).Deserialize(stream), Configuration)
+                Return CType(Serializer.Deserialize(stream), Configuration)
             End Using
         End Function
 
@@ -32,8 +34,7 @@ Namespace AppConfig
         Public Shared Function Save(ByVal file As String, ByVal conf As Configuration) As Boolean
             Try
                 Using stream As New IO.FileStream(file, IO.FileMode.Create, IO.FileAccess.Write)
-                    Dim serializer As New Xml.Serialization.XmlSerializer(GetType(Configuration))
-                    serializer.Serialize(stream, conf)
+                    Serializer.Serialize(stream, conf)
                 End Using
                 Return True
             Catch ex As Exception
